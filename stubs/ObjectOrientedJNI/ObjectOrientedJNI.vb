@@ -42,7 +42,7 @@ Public Class GlobalReference
     Public Sub New(ByVal o As Object, ByVal isNew As Boolean)
         SyncLock kept
             Reference = New IntPtr(kept.Count + 1)
-            kept.Add(kept.Count + 1, o)
+            kept.Add(Reference.ToInt32(), o)
         End SyncLock
         [Object] = o
     End Sub
