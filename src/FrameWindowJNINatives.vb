@@ -15,12 +15,12 @@ Public Class FrameWindowJNINatives
             Return 0
         End Try
     End Function
-    Public Shared Sub Java_FrameWindow_dispose(ByVal env As Integer, ByVal obj As Integer, ByVal p0 As Integer _
+    Public Shared Sub Java_FrameWindow_dispose(ByVal env As Integer, ByVal obj As Integer, ByVal peer As Integer _
                                      )
         Try
 
             Dim inst As New FrameWindowJNINImpl(New JObject(obj))
-            inst.dispose(p0)
+            inst.dispose(peer)
         Catch e As Exception
             ' No .NET exception may reach Java; a failure shows up there as a Java exception.
             JNIEnvHelper.ThrowNew("Exception in Native Code")

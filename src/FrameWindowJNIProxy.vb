@@ -7,7 +7,7 @@ Imports ObjectOrientedJNI
 Public MustInherit Class FrameWindowJNIProxy
     Inherits VBInJava.ObjectOrientedJNI_VB.FrameWindow
     Public MustOverride Function create() As Integer
-    Public MustOverride Sub dispose(ByVal p0 As Integer _
+    Public MustOverride Sub dispose(ByVal peer As Integer _
                                 )
     Public Sub New(ByVal o As JObject)
         MyBase.New(o)
