@@ -10,7 +10,7 @@ Public Class FrameWindowJNINImpl
         Dim w As New MyEmbeddedFrame(Me)
         ' Java keeps only the returned integer, so dispose must get this same value back.
         Dim ref As New GlobalReference(w, True)
-        Return CType(ref.Reference, System.IntPtr).ToInt32
+        Return ref.Reference.ToInt32
     End Function
 
     Public Overrides Sub dispose(ByVal peer As Integer _
